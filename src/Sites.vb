@@ -99,6 +99,7 @@ Public Class Sites
     Private Sub cbo3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo3.SelectedIndexChanged
         If bInsert = True Then
             If cbo3.SelectedIndex = 0 Then
+                OK_Button.Enabled = False
                 re(1) = ""
             Else
                 If re(0) <> "" Then OK_Button.Enabled = True

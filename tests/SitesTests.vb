@@ -68,6 +68,10 @@ Public Class SitesTests
             Assert.True(dlg.OK_Button.Enabled)
             dlg.cbo5.SelectedIndex = 0
             Assert.False(dlg.OK_Button.Enabled)
+            dlg.cbo5.SelectedIndex = 1
+            Assert.True(dlg.OK_Button.Enabled)
+            dlg.cbo3.SelectedIndex = 0
+            Assert.False(dlg.OK_Button.Enabled)
         End Using
     End Sub
 
